@@ -265,21 +265,22 @@ Public Class Form1
                 inputstring = HttpUtility.HtmlDecode(inputstring)
             ElseIf enctype = "txt" Then
 
-                ' Order matters. Lowercase pairs run first, so "aae" becomes "åe", not "aæ". Every
-                ' matching pair is replaced, even inside words, so "poet" becomes "pøt".
-                inputstring = inputstring.Replace("aa", "å")
-                inputstring = inputstring.Replace("ae", "æ")
-                inputstring = inputstring.Replace("oe", "ø")
+                ' Order matters. Entities run before the pairs, as "&aelig;" holds "ae". Lowercase
+                ' pairs run first, so "aae" becomes "åe", not "aæ". Every matching pair is replaced,
+                ' even inside words, so "poet" becomes "pøt".
                 inputstring = inputstring.Replace("&aring;", "å")
                 inputstring = inputstring.Replace("&aelig;", "æ")
                 inputstring = inputstring.Replace("&oslash;", "ø")
+                inputstring = inputstring.Replace("aa", "å")
+                inputstring = inputstring.Replace("ae", "æ")
+                inputstring = inputstring.Replace("oe", "ø")
 
-                inputstring = inputstring.Replace("AA", "Å")
-                inputstring = inputstring.Replace("AE", "Æ")
-                inputstring = inputstring.Replace("OE", "Ø")
                 inputstring = inputstring.Replace("&Aring;", "Å")
                 inputstring = inputstring.Replace("&AElig;", "Æ")
                 inputstring = inputstring.Replace("&Oslash;", "Ø")
+                inputstring = inputstring.Replace("AA", "Å")
+                inputstring = inputstring.Replace("AE", "Æ")
+                inputstring = inputstring.Replace("OE", "Ø")
 
                 ' String.Replace is case-sensitive, so "Aa" needs its own step. "aA" is never
                 ' converted.
