@@ -57,6 +57,7 @@ Public Class Form1
                 letworkring = whatsnewsr.ReadLine()
                 whats_new = whats_new & letworkring & vbCrLf
             End While
+            whatsnewsr.Close()
             whatsnewbox.Text = whats_new
         Else
             whatsnewbox.Text = "whatsnew.txt file not found"
@@ -133,7 +134,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub but_quit_Click(sender As System.Object, e As System.EventArgs) Handles but_exit.Click, but_quit.Click
+    Private Sub but_quit_Click(sender As System.Object, e As System.EventArgs) Handles but_quit.Click
         WindowState = FormWindowState.Minimized
         Visible = False
         NotifyIcon1.Visible = True
@@ -233,7 +234,8 @@ Public Class Form1
         ' True only asks for a byte order mark through GetPreamble. GetBytes never adds one.
         Dim utf8 As New System.Text.UTF8Encoding(True)
         Dim encodedBytes As Byte() = utf8.GetBytes(str)
-        Return utf8.GetString(encodedBytes)
+        ' Each byte becomes the Latin-1 character of that code, so "æ" gives "Ã¦".
+        Return System.Text.Encoding.GetEncoding(28591).GetString(encodedBytes)
     End Function
 
     ''' <summary>

@@ -140,8 +140,19 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub TrayExit_EndsAtOnce()
+    Public Sub ExitButtonNo_KeepsWindow_TrayExitEndsAtOnce()
         Dim form = ShowForm()
+        ' The question box is modal; the timer answers No from inside its loop.
+        Dim answer As New Timer() With {.Interval = 300}
+        AddHandler answer.Tick, Sub()
+                                    answer.Stop()
+                                    For Each box In Application.OpenForms.Cast(Of Form).ToList()
+                                        box.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "No")?.PerformClick()
+                                    Next
+                                End Sub
+        answer.Start()
+        form.but_exit.PerformClick()
+        Assert.True(form.Visible)
         form.ExitToolStripMenuItem.PerformClick()
         Assert.True(form.IsDisposed)
     End Sub
