@@ -44,9 +44,9 @@ Public Class Form1
         boxcontent += "Written by Alex Sample" & vbCrLf
         abouttext.Text = boxcontent
 
-        Dim letworkring As String
+        Dim whatsnewline As String
         Dim whats_new As String
-        letworkring = ""
+        whatsnewline = ""
         whats_new = ""
         Dim path As String = AppDomain.CurrentDomain.BaseDirectory() & "whatsnew.txt"
 
@@ -54,8 +54,8 @@ Public Class Form1
             Dim whatsnewsr As StreamReader = New StreamReader(path)
             ' Peek returns -1 at end of file, which also ends the loop at once on an empty file.
             While whatsnewsr.Peek() <> -1
-                letworkring = whatsnewsr.ReadLine()
-                whats_new = whats_new & letworkring & vbCrLf
+                whatsnewline = whatsnewsr.ReadLine()
+                whats_new = whats_new & whatsnewline & vbCrLf
             End While
             whatsnewsr.Close()
             whatsnewbox.Text = whats_new
