@@ -123,9 +123,7 @@ Public Class Form1
     End Sub
 
     Private Sub but_exit_Click(sender As System.Object, e As System.EventArgs) Handles but_exit.Click
-        Dim exittext As String
-        exittext = CStr(MsgBox("Are you sure want to exit?", vbYesNo, "Exit?"))
-        If exittext = vbYes Then
+        If MsgBox("Are you sure want to exit?", vbYesNo, "Exit?") = vbYes Then
             ' Application.Exit raises FormClosing, which would cancel the exit without this flag.
             doclose = True
             ' Disposing the NotifyIcon removes the tray icon at once.
@@ -179,15 +177,12 @@ Public Class Form1
 
     Private Sub TextBox1_TextChanged_1(sender As System.Object, e As System.EventArgs) Handles TextBox1.TextChanged
         Dim cursorpos As Integer = TextBox1.SelectionStart
-        Dim len_cnt As Integer = 0
-        Dim result As String = ""
         ' Needs both combos to have a selection, or SelectedItem is Nothing. Form1_Load and
         ' TextBox1_GotFocus set index 0 for that.
-        result = EncDec(TextBox1.Text, enctype.SelectedItem.ToString.ToLower, encodedo.SelectedItem.ToString.ToLower)
-        TextBox2.Text = result
+        TextBox2.Text = EncDec(TextBox1.Text, enctype.SelectedItem.ToString.ToLower, encodedo.SelectedItem.ToString.ToLower)
 
         If cursorpos > 0 Then
-            TextBox1.Select(cursorpos + len_cnt, 0)
+            TextBox1.Select(cursorpos, 0)
         Else
             TextBox1.Select(0, 0)
         End If
@@ -244,9 +239,7 @@ Public Class Form1
     ''' unchanged. On an exception the message text becomes the result.
     ''' </summary>
     Public Shared Function EncDec(inputstring As String, enctype As String, encodedecode As String) As String
-        Dim starts As Integer
         Try
-            starts = 0
             If enctype = "url" Then
                 If encodedecode = "encode" Then
                     inputstring = HttpUtility.UrlEncode(inputstring)
